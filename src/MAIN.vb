@@ -316,6 +316,7 @@ Public Class MAIN
     End Sub
 
     Private Sub MAIN_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SettingsMod.LoadAllSettings()
         SettingsMod.SettingsLoadDefaultsForAll()
         ' These keys are the ImageKey values set on items elsewhere. Renaming one here leaves
         ' those items without an icon.

@@ -21,7 +21,9 @@ Module SettingsMod
 
 #Region "SETTINGS - LOADERS"
 
-    Private Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
+    Private Sub Sleep(ByVal dwMilliseconds As Integer)
+        Threading.Thread.Sleep(dwMilliseconds)
+    End Sub
 
     Public Sub SettingsLoadDefaultsForAll()
 
