@@ -255,6 +255,7 @@ Module SearchModule
                     lvitem.Tag = stuff
                     lvitem.Text = stuff 'ADD ITEM TO LV-COLLECTION
                     lvitem.ImageKey = "folder"
+                    lvitem.Checked = VLU
                     MAIN.ListView1.Items.Add(lvitem) 'ADD ITEM TO LV
                 End While
                 MAIN.ListView1.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
