@@ -160,6 +160,7 @@ Module SearchModule
             'END OF SINGLE FOLDER CHECK
 
         End While
+        TTLFLDRS.Clear() 'A CANCELLED SCAN LEAVES FOLDERS HERE THAT THE NEXT SCAN MUST NOT LIST
 
         MAIN.ToolStripProgressBar1.Value = MAIN.ToolStripProgressBar1.Maximum
 
