@@ -59,7 +59,9 @@ Friend Module Ui
             If dialog.Modal AndAlso dialog.Visible AndAlso dialog.DialogResult = DialogResult.None AndAlso Answers.Count > 0 Then
                 Dim next_ = Answers.Dequeue()
                 If Answers.Count = 0 Then AnswerTimer.Stop()
-                Answered.Add(dialog.Name & ":" & String.Join("|", AllControls(dialog).Select(Function(c) c.Text)))
+                ' Mono's message box draws its text itself and keeps it in this field.
+                Dim message As Reflection.FieldInfo = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Answered.Add(dialog.Name & ":" & If(message Is Nothing, "", message.GetValue(dialog)) & "|" & String.Join("|", AllControls(dialog).Select(Function(c) c.Text)))
                 If next_.Value IsNot Nothing Then next_.Value.Invoke(dialog)
                 AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = next_.Key).PerformClick()
                 Exit For
