@@ -11,6 +11,7 @@ Friend Module Ui
 
     Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
     Private ReadOnly Answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
+    Private ReadOnly Closing As New HashSet(Of Form)
     Private Worker As Thread
     Private WithEvents AnswerTimer As Windows.Forms.Timer
 
@@ -40,7 +41,8 @@ Friend Module Ui
                      End Try
                      done.Set()
                  End Sub)
-        Assert.True(done.Wait(120000), "the test did not finish: a dialog was left open")
+        Assert.True(done.Wait(120000), "the test did not finish: a dialog was left open; answered: " & String.Join(" / ", Answered) & "; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Modal, " (modal)", ""))))
+        If failure Is Nothing Then failure = Answered.Where(Function(a) a.StartsWith("failed: ")).Select(Function(a) New Exception(a)).FirstOrDefault()
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -56,13 +58,20 @@ Friend Module Ui
 
     Private Sub AnswerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles AnswerTimer.Tick
         For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If dialog.Modal AndAlso dialog.Visible AndAlso dialog.DialogResult = DialogResult.None AndAlso Answers.Count > 0 Then
+            If dialog.Modal AndAlso dialog.Visible AndAlso Not Closing.Contains(dialog) AndAlso Answers.Count > 0 Then
                 Dim next_ = Answers.Dequeue()
                 If Answers.Count = 0 Then AnswerTimer.Stop()
                 ' Mono's message box draws its text itself and keeps it in this field.
                 Dim message As Reflection.FieldInfo = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Answered.Add(dialog.Name & ":" & If(message Is Nothing, "", message.GetValue(dialog)) & "|" & String.Join("|", AllControls(dialog).Select(Function(c) c.Text)))
-                If next_.Value IsNot Nothing Then next_.Value.Invoke(dialog)
+                Try
+                    If next_.Value IsNot Nothing Then next_.Value.Invoke(dialog)
+                Catch ex As Exception
+                    Answered.Add("failed: " & ex.ToString())
+                End Try
+                ' Until it hides, the dialog clicked here is not answered again; shown again, it is.
+                Closing.Add(dialog)
+                AddHandler dialog.VisibleChanged, Sub() Closing.Remove(dialog)
                 AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = next_.Key).PerformClick()
                 Exit For
             End If
@@ -89,8 +98,6 @@ Friend Module Ui
     ''' ScanLocations text.
     ''' </summary>
     Public Function Start(Optional ByVal ignored As String = Nothing, Optional ByVal excluded As String = "", Optional ByVal scanLocations As String = "") As MAIN
-        Global.Fast_Empty_Folder_Finder.My.MyProject.Forms.MAIN = Nothing
-        Globals.GlobalCancelScan = False
         If Directory.Exists(SettingsMod.Settings_FOLDERPATH) Then Directory.Delete(SettingsMod.Settings_FOLDERPATH, True)
         If ignored IsNot Nothing Then
             Directory.CreateDirectory(SettingsMod.Settings_FOLDERPATH)
@@ -98,9 +105,31 @@ Friend Module Ui
             File.WriteAllText(SettingsMod.Settings_Excluded_FILEPATH, excluded)
             File.WriteAllText(SettingsMod.Settings_ScanLocs_FILEPATH, scanLocations)
         End If
+        Return Restart()
+    End Function
+
+    ''' <summary>Starts the program again with the settings it saved.</summary>
+    Public Function Restart() As MAIN
+        Global.Fast_Empty_Folder_Finder.My.MyProject.Forms.MAIN = Nothing
+        Globals.GlobalCancelScan = False
         Global.Fast_Empty_Folder_Finder.My.MyProject.Forms.MAIN.Show()
         Return Global.Fast_Empty_Folder_Finder.My.MyProject.Forms.MAIN
     End Function
+
+    ''' <summary>Puts results in the list as a scan does, each item's Tag and Text its path.</summary>
+    Public Sub AddResults(ByVal form As MAIN, ByVal ParamArray paths() As String)
+        For Each folder As String In paths
+            form.ListView1.Items.Add(New ListViewItem(folder) With {.Tag = folder})
+        Next
+    End Sub
+
+    ''' <summary>Selects the results at these indexes, as clicks in the list do.</summary>
+    Public Sub SelectResults(ByVal form As MAIN, ByVal ParamArray indexes() As Integer)
+        form.ListView1.SelectedItems.Clear()
+        For Each index As Integer In indexes
+            form.ListView1.Items(index).Selected = True
+        Next
+    End Sub
 
     ''' <summary>A new temporary folder holding the given relative folders and files.</summary>
     Public Function MakeTree(ByVal ParamArray entries() As String) As String
@@ -115,6 +144,12 @@ Friend Module Ui
             End If
         Next
         Return root
+    End Function
+
+    ''' <summary>Waits for Timer1 to check the gathered folders and bring the post-scan toolbar; returns the results.</summary>
+    Public Function Results(ByVal form As MAIN) As String()
+        WaitFor(Function() form.Button_NewScan.Visible)
+        Return Listed(form)
     End Function
 
     Public Function Listed(ByVal form As MAIN) As String()
