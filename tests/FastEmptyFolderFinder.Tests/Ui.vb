@@ -13,6 +13,7 @@ Friend Module Ui
     Private ReadOnly Answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private ReadOnly Closing As New HashSet(Of Form)
     Private Worker As Thread
+    Private FillFailure As Exception
     Private WithEvents AnswerTimer As Windows.Forms.Timer
 
     ''' <summary>Every dialog answered so far, with the text it showed.</summary>
@@ -35,6 +36,7 @@ Friend Module Ui
                      Try
                          Answers.Clear()
                          Answered.Clear()
+                         FillFailure = Nothing
                          steps()
                      Catch ex As Exception
                          failure = ex
@@ -42,7 +44,7 @@ Friend Module Ui
                      done.Set()
                  End Sub)
         Assert.True(done.Wait(120000), "the test did not finish: a dialog was left open; answered: " & String.Join(" / ", Answered) & "; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Modal, " (modal)", ""))))
-        If failure Is Nothing Then failure = Answered.Where(Function(a) a.StartsWith("failed: ")).Select(Function(a) New Exception(a)).FirstOrDefault()
+        If failure Is Nothing Then failure = FillFailure
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -67,7 +69,8 @@ Friend Module Ui
                 Try
                     If next_.Value IsNot Nothing Then next_.Value.Invoke(dialog)
                 Catch ex As Exception
-                    Answered.Add("failed: " & ex.ToString())
+                    ' Fails the test once the dialog is closed, which it still must be.
+                    FillFailure = ex
                 End Try
                 ' Until it hides, the dialog clicked here is not answered again; shown again, it is.
                 Closing.Add(dialog)
