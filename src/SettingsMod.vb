@@ -180,17 +180,15 @@ TryAgain:
                 Path2Save = Settings_Excluded_FILEPATH
         End Select
 
-        ' An empty list writes nothing, so the file keeps its earlier contents. Items are written
-        ' as C:\a|C:\b| and the loaders drop the empty trailing piece.
-        If LBX.Items.Count > 0 Then
-            For Each item As String In LBX.Items
-                OutputString2 += item & "|"
-            Next
-            My.Application.DoEvents()
-            My.Computer.FileSystem.WriteAllText(Path2Save, OutputString2, False)
+        ' Items are written as C:\a|C:\b| (an empty list as an empty file) and the loaders drop the
+        ' empty trailing piece.
+        For Each item As String In LBX.Items
+            OutputString2 += item & "|"
+        Next
+        My.Application.DoEvents()
+        My.Computer.FileSystem.WriteAllText(Path2Save, OutputString2, False)
 
-            My.Application.DoEvents()
-        End If
+        My.Application.DoEvents()
 
     End Function
     Public Sub AppendExcludedItem(ByVal InputToAppendToExclusion As String)
