@@ -27,8 +27,17 @@ Public Class SettingsTests
                                        locations.Button_Remove.PerformClick()
                                    End Sub)
                    form.Button_ChooseLocations.PerformClick()
-                   Ui.Restart()
+                   form = Ui.Restart()
                    Assert.Equal({two}, SettingsMod.SelectedScanLocations.Cast(Of String)())
+                   ' Removing the last entry saves the emptied list.
+                   Ui.Answer("OK", Sub(dialog)
+                                       Dim locations As LOCS = CType(dialog, LOCS)
+                                       locations.ListBox1.SelectedIndex = 0
+                                       locations.Button_Remove.PerformClick()
+                                   End Sub)
+                   form.Button_ChooseLocations.PerformClick()
+                   Assert.Equal("", File.ReadAllText(SettingsMod.Settings_ScanLocs_FILEPATH))
+                   Assert.Empty(SettingsMod.SelectedScanLocations)
                End Sub)
     End Sub
 
