@@ -255,7 +255,11 @@ Public Class MAIN
         End If
         My.Application.DoEvents()
         If openDialog.ShowDialog() = DialogResult.OK Then
-            LoadListOfResultsToThisFile(openDialog.FileName)
+            Try
+                LoadListOfResultsToThisFile(openDialog.FileName)
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
             My.Application.DoEvents()
         End If
         ToggleControlAvailability(True)
