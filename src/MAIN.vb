@@ -204,6 +204,7 @@ Public Class MAIN
         Dim unusedFlag As Boolean
         Dim folderPath As String
         Dim contents As String = My.Computer.FileSystem.ReadAllText(InputtedFileName)
+        Dim itemsBefore As Integer = ListView1.Items.Count
         My.Application.DoEvents()
         unusedFlag = False
         ToolStripStatusLabel1.Text = "Importing list and Verifying emptiness..."
@@ -234,7 +235,7 @@ Public Class MAIN
             End If
             My.Application.DoEvents()
         Next
-        ToolStripStatusLabel1.Text = "Finished importing list! " & CStr(ListView1.Items.Count) & " items imported!"
+        ToolStripStatusLabel1.Text = "Finished importing list! " & CStr(ListView1.Items.Count - itemsBefore) & " items imported!"
         My.Application.DoEvents()
         ' After an import the toolbar switches to the post-scan layout, just as it does after a
         ' scan.
