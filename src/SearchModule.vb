@@ -41,9 +41,10 @@ Module SearchModule
                 End If
                 My.Application.DoEvents()
             Else 'reset scan
-                ' The flag is cleared here, so only the path reached while cancelling is skipped
-                ' and any later paths still scan.
+                ' The flag is cleared here, so the folders gathered so far are still checked, and
+                ' no later path is scanned.
                 GlobalCancelScan = False
+                Exit For
 
             End If
 
