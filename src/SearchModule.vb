@@ -198,6 +198,7 @@ Module SearchModule
         MAIN.Button_DeleteChecked.Enabled = ScanOn
         MAIN.Button_OptionDropdown.Enabled = ScanOn
         MAIN.Button_ChooseLocations.Enabled = ScanOn
+        MAIN.ToolStrip1.PerformLayout() 'UNDER MONO A NEWLY SHOWN ITEM IS NOT PLACED UNTIL THE NEXT LAYOUT, SO CANCEL SCAN COULD NOT BE CLICKED
 
 
     End Sub
