@@ -85,11 +85,12 @@ LOOPAGAIN:
 
     Public Sub LoadSelectedExclusions()
         'load the exclusions
+        Dim Tries As Integer = 0
 
 TryAgain:
 
-        ' Cleared inside the retry so a failed partial read leaves no stale entries. Any exception
-        ' rereads with no limit, so the file must exist first, as LoadAllSettings ensures.
+        ' Cleared inside the retry so a failed partial read leaves no stale entries. A failed read
+        ' is tried three times in all and then raised to the caller.
         SelectedExclusions.Clear()
 
         Try
@@ -106,7 +107,9 @@ TryAgain:
             My.Application.DoEvents()
 
         Catch ex As Exception
-            GoTo TryAgain
+            Tries += 1
+            If Tries < 3 Then GoTo TryAgain
+            Throw
         End Try
 
 
