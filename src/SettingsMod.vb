@@ -192,7 +192,7 @@ TryAgain:
         My.Computer.FileSystem.WriteAllText(Path2Save, OutputString2, False)
 
         My.Application.DoEvents()
-
+        Return True
     End Function
     Public Sub AppendExcludedItem(ByVal InputToAppendToExclusion As String)
         ' The leading separator keeps the new path apart from the last entry; the blank piece this
