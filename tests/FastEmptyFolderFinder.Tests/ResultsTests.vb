@@ -97,6 +97,22 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
+    Public Sub ImportOfAListItCannotReadShowsTheErrorAndGivesTheToolbarsBack()
+        Ui.Run(Sub()
+                   Dim root As String = Ui.MakeTree("a/")
+                   Dim list As String = Path.Combine(root, "bad.feff")
+                   File.WriteAllText(list, Path.Combine(root, "a") & "|yes" & vbCrLf)
+                   Dim form As MAIN = Ui.Start()
+                   Ui.Answer("Open", Sub(dialog) dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = list)
+                   Ui.Answer("OK")
+                   form.ImportToolStripMenuItem.PerformClick()
+                   Assert.Contains("Boolean", Ui.Answered(1))
+                   Assert.True(form.ToolStrip1.Enabled)
+                   Assert.True(form.ToolStrip2.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteCheckedRemovesOnlyCheckedFoldersAndMarksEachItem()
         Ui.Run(Sub()
                    Dim root As String = Ui.MakeTree("gone/", "kept/")

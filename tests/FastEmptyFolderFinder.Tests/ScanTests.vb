@@ -53,6 +53,8 @@ Public Class ScanTests
                    ' until Timer1 has checked them.
                    form.Button_ScanNow.PerformClick()
                    Assert.True(form.Button_CancelScan.Visible)
+                   ' A click where Cancel Scan is drawn reaches it.
+                   Assert.Same(form.Button_CancelScan, form.ToolStrip1.GetItemAt(form.Button_CancelScan.Bounds.Location + New Drawing.Size(5, 5)))
                    Ui.Answer("No")
                    form.Button_CancelScan.PerformClick()
                    Assert.Equal(50, Ui.Results(form).Length)
@@ -70,6 +72,30 @@ Public Class ScanTests
                    SettingsMod.LoadSelectedScanLocations()
                    form.Button_ScanNow.PerformClick()
                    Assert.Equal({Path.Combine(small, "only")}, Ui.Results(form))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancelWhileGatheringScansNoLaterLocation()
+        Ui.Run(Sub()
+                   Dim first As String = Ui.MakeTree("d/e/")
+                   Dim second As String = Ui.MakeTree("only/")
+                   Dim third As String = Ui.MakeTree("only/")
+                   Dim form As MAIN = Ui.Start("", "", first & "|" & second & "|" & third & "|")
+                   ' The user cancels at the first "folders found..." count. After a quarter second
+                   ' with no count, that comes at the first location's own folder.
+                   Dim cancelled As Boolean = False
+                   AddHandler form.ToolStripStatusLabel1.TextChanged, Sub()
+                                                                          If Not cancelled Then
+                                                                              cancelled = True
+                                                                              form.Button_CancelScan.PerformClick()
+                                                                          End If
+                                                                      End Sub
+                   Threading.Thread.Sleep(300)
+                   Ui.Answer("Yes")
+                   form.Button_ScanNow.PerformClick()
+                   Assert.Contains("cancel the scan", Ui.Answered.Single())
+                   Assert.Empty(Ui.Results(form))
                End Sub)
     End Sub
 

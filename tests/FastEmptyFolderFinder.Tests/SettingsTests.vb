@@ -70,6 +70,10 @@ Public Class SettingsTests
                    Assert.Equal({"a.txt", "b.txt"}, SettingsMod.SelectedIgnored.Cast(Of String)())
                    Assert.Equal({"/x/y"}, SettingsMod.SelectedExclusions.Cast(Of String)())
                    Assert.Equal({folder}, SettingsMod.SelectedScanLocations.Cast(Of String)())
+                   ' An exclusions file that cannot be read is raised to the caller, not reread for ever.
+                   File.Delete(SettingsMod.Settings_Excluded_FILEPATH)
+                   Dim load As Task = Task.Run(Sub() SettingsMod.LoadSelectedExclusions())
+                   Assert.IsType(Of FileNotFoundException)(Assert.Throws(Of AggregateException)(Sub() load.Wait(10000)).InnerException)
                End Sub)
     End Sub
 
