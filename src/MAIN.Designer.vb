@@ -66,7 +66,7 @@ Partial Class MAIN
         Me.SystemFoldersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HiddenFoldersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripTextBox2 = New System.Windows.Forms.ToolStripTextBox
-        Me.DeselectunchedkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeselectuncheckToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AllToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.SystemFoldersToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.HiddenFoldersToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
@@ -442,7 +442,7 @@ Partial Class MAIN
         '
         'ListMenuButton
         '
-        Me.ListMenuButton.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ListToolStripMenuItem, Me.ToolStripSeparator6, Me.SelectToolStripMenuItem, Me.DeselectunchedkToolStripMenuItem, Me.ToolStripMenuItem5, Me.ToolStripSeparator1, Me.ToolStripMenuItem1, Me.RemoveToolStripMenuItem, Me.ToolStripSeparator4, Me.ToolStripTextBox1, Me.ToolStripSeparator5, Me.ReverifyEmptinessToolStripMenuItem})
+        Me.ListMenuButton.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ListToolStripMenuItem, Me.ToolStripSeparator6, Me.SelectToolStripMenuItem, Me.DeselectuncheckToolStripMenuItem, Me.ToolStripMenuItem5, Me.ToolStripSeparator1, Me.ToolStripMenuItem1, Me.RemoveToolStripMenuItem, Me.ToolStripSeparator4, Me.ToolStripTextBox1, Me.ToolStripSeparator5, Me.ReverifyEmptinessToolStripMenuItem})
         Me.ListMenuButton.Name = "ListMenuButton"
         Me.ListMenuButton.ShowImageMargin = False
         Me.ListMenuButton.Size = New System.Drawing.Size(157, 227)
@@ -506,12 +506,12 @@ Partial Class MAIN
         Me.ToolStripTextBox2.Text = "Folders with..."
         Me.ToolStripTextBox2.Visible = False
         '
-        'DeselectunchedkToolStripMenuItem
+        'DeselectuncheckToolStripMenuItem
         '
-        Me.DeselectunchedkToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AllToolStripMenuItem2, Me.SystemFoldersToolStripMenuItem2, Me.HiddenFoldersToolStripMenuItem2, Me.ToolStripTextBox4})
-        Me.DeselectunchedkToolStripMenuItem.Name = "DeselectunchedkToolStripMenuItem"
-        Me.DeselectunchedkToolStripMenuItem.Size = New System.Drawing.Size(156, 22)
-        Me.DeselectunchedkToolStripMenuItem.Text = "De-select (uncheck)"
+        Me.DeselectuncheckToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AllToolStripMenuItem2, Me.SystemFoldersToolStripMenuItem2, Me.HiddenFoldersToolStripMenuItem2, Me.ToolStripTextBox4})
+        Me.DeselectuncheckToolStripMenuItem.Name = "DeselectuncheckToolStripMenuItem"
+        Me.DeselectuncheckToolStripMenuItem.Size = New System.Drawing.Size(156, 22)
+        Me.DeselectuncheckToolStripMenuItem.Text = "De-select (uncheck)"
         '
         'AllToolStripMenuItem2
         '
@@ -814,7 +814,7 @@ Partial Class MAIN
     Friend WithEvents SystemFoldersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HiddenFoldersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripTextBox2 As System.Windows.Forms.ToolStripTextBox
-    Friend WithEvents DeselectunchedkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeselectuncheckToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AllToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SystemFoldersToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HiddenFoldersToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem

@@ -68,7 +68,7 @@ Public Class MAIN
         My.Forms.ABOUT.ShowDialog()
     End Sub
 
-    Private Sub ToolStripSplitButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ChooseLocations.Click
+    Private Sub Button_ChooseLocations_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ChooseLocations.Click
         My.Forms.LOCS.ShowDialog()
     End Sub
 
@@ -83,7 +83,7 @@ Public Class MAIN
             ' reachable.
             ListToolStripMenuItem.Enabled = True
             SelectToolStripMenuItem.Enabled = False
-            DeselectunchedkToolStripMenuItem.Enabled = False
+            DeselectuncheckToolStripMenuItem.Enabled = False
             ToolStripMenuItem5.Enabled = False
             ToolStripMenuItem1.Enabled = False
             RemoveToolStripMenuItem.Enabled = False
@@ -93,7 +93,7 @@ Public Class MAIN
         If ListPopulated Then
             ListToolStripMenuItem.Enabled = True
             SelectToolStripMenuItem.Enabled = True
-            DeselectunchedkToolStripMenuItem.Enabled = True
+            DeselectuncheckToolStripMenuItem.Enabled = True
             ToolStripMenuItem5.Enabled = True
             ToolStripMenuItem1.Enabled = True
             RemoveToolStripMenuItem.Enabled = True
@@ -357,7 +357,7 @@ Public Class MAIN
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_NewScan.Click
+    Private Sub Button_NewScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_NewScan.Click
         ListView1.Items.Clear()
         TogglePreAndPostScan(True)
     End Sub
