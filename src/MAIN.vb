@@ -191,7 +191,7 @@ Public Class MAIN
         Dim item As ListViewItem
         For Each item In ListView1.Items
             ' CStr of a Boolean writes "True" or "False", which CBool reads back on import. Keep
-            ' this format in step with LoadListOfResultsToThisFile.
+            ' this format in step with LoadListOfResultsFromThisFile.
             contents = contents & item.Tag.ToString() & "|" & CStr(item.Checked) & vbCrLf
         Next
         ' Passing False for append overwrites an existing file.
@@ -200,7 +200,7 @@ Public Class MAIN
         MsgBox("File Saved Successfully!")
     End Sub
 
-    Public Sub LoadListOfResultsToThisFile(ByVal InputtedFileName As String)
+    Public Sub LoadListOfResultsFromThisFile(ByVal InputtedFileName As String)
         Dim unusedFlag As Boolean
         Dim folderPath As String
         Dim contents As String = My.Computer.FileSystem.ReadAllText(InputtedFileName)
@@ -257,7 +257,7 @@ Public Class MAIN
         My.Application.DoEvents()
         If openDialog.ShowDialog() = DialogResult.OK Then
             Try
-                LoadListOfResultsToThisFile(openDialog.FileName)
+                LoadListOfResultsFromThisFile(openDialog.FileName)
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try

@@ -75,7 +75,7 @@ Public Class ResultsTests
                    Directory.Delete(Path.Combine(root, "removed"))
                    form.ListView1.Items.Clear()
                    Ui.Answer("OK")
-                   form.LoadListOfResultsToThisFile(list)
+                   form.LoadListOfResultsFromThisFile(list)
                    Assert.Equal({Path.Combine(root, "off"), Path.Combine(root, "on")}, Ui.Listed(form))
                    Assert.Equal({Path.Combine(root, "on")}, Checked(form))
                    Assert.Equal("Finished importing list! 2 items imported!", form.ToolStripStatusLabel1.Text)
