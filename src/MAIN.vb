@@ -201,12 +201,10 @@ Public Class MAIN
     End Sub
 
     Public Sub LoadListOfResultsFromThisFile(ByVal InputtedFileName As String)
-        Dim unusedFlag As Boolean
         Dim folderPath As String
         Dim contents As String = My.Computer.FileSystem.ReadAllText(InputtedFileName)
         Dim itemsBefore As Integer = ListView1.Items.Count
         My.Application.DoEvents()
-        unusedFlag = False
         ToolStripStatusLabel1.Text = "Importing list and Verifying emptiness..."
         Dim checkedText As String
         Dim folderInfo As DirectoryInfo
@@ -217,8 +215,8 @@ Public Class MAIN
             checkedText = ""
             If Trim(line).Length <> 0 Then
                 If line.Contains("|") Then
-                    folderPath = Split(line, "|", -1, CompareMethod.Text).GetValue(0).ToString()
-                    checkedText = Split(line, "|", -1, CompareMethod.Text).GetValue(1).ToString()
+                    folderPath = Split(line, "|", -1, CompareMethod.Text)(0)
+                    checkedText = Split(line, "|", -1, CompareMethod.Text)(1)
                     My.Application.DoEvents()
                     ' Folders that no longer exist are skipped without notice, so the imported
                     ' count can be lower than the line count.
@@ -309,12 +307,11 @@ Public Class MAIN
     ''' the list stops repainting.
     ''' </summary>
     Public Sub ToggleControlAvailability(ByVal IsEnabled As Boolean)
-        Dim enabledValue As Boolean = True
         ToolStrip1.Enabled = IsEnabled
         ToolStrip2.Enabled = IsEnabled
         If Not IsEnabled Then
             ListView1.BeginUpdate()
-        ElseIf IsEnabled = enabledValue Then
+        Else
             ListView1.EndUpdate()
         End If
         My.Application.DoEvents()

@@ -31,8 +31,7 @@ Module SearchModule
                 If My.Computer.FileSystem.DirectoryExists(Trim(path)) Then
 
                     Try
-                        Dim inputpath As String = path
-                        Dim di As New System.IO.DirectoryInfo(inputpath)
+                        Dim di As New System.IO.DirectoryInfo(path)
                         Dim DirectoryList() As System.IO.DirectoryInfo = di.GetDirectories 'get folder objects for each dir in scan location
                         My.Application.DoEvents()
                         WorkWithDirectory(di)
