@@ -1,5 +1,5 @@
 Module SearchModule
-    Private SearchIsRunnin As Boolean = False
+    Private SearchIsRunning As Boolean = False
     ''' <summary>
     ''' Tick deadline shared with CheckFolder. A check at tick 10000 sets it to 10250, so UI
     ''' refreshes come at most about four times a second.
